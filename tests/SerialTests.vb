@@ -48,8 +48,9 @@ Public Class SerialTests
         ' The backup is the unit's first config, from before any send.
         Assert.Contains("threshold_alarm_front = 150", File.ReadAllLines(config.Replace("config.txt", "config_bkp.txt")))
         Assert.False(GuiLinked())
-        Assert.Equal({"sudo systemctl disable gui.service", "sudo systemctl stop gui.service"}, Log().Skip(Log().Length - 4).Take(2))
-        Assert.Equal("sudo systemctl restart process.service", Log().Last())
+        Dim done = Log()
+        Assert.Equal({"sudo systemctl disable gui.service", "sudo systemctl stop gui.service"}, done.Skip(done.Length - 4).Take(2))
+        Assert.Equal("sudo systemctl restart process.service", done.Last())
 
         Using form = Open()
             Click(form, "Button1")
@@ -68,7 +69,8 @@ Public Class SerialTests
         End Using
         Assert.True(GuiLinked())
         Assert.Contains("rtsp_stream_out = 1", File.ReadAllLines(config))
+        Dim done = Log()
         Assert.Equal({"sudo chmod +x /home/kiwi/app/kiwieye_app/kiwieye-app", "sudo systemctl enable gui.service", "sudo systemctl restart gui.service"},
-                     Log().Skip(Log().Length - 5).Take(3))
+                     done.Skip(done.Length - 5).Take(3))
     End Sub
 End Class
