@@ -85,6 +85,12 @@ Public Class Form1
         ' Everything before the first "[" is dropped, including the login echo, the prompts and
         ' the cat command. This Split also removes that "[", so it is put back below.
         Dim readingArray = Split(Incoming, "[", 2, CompareMethod.Binary)
+        ' Without a "[" nothing was read as config, e.g. a failed login or a missing config.txt.
+        If readingArray.Length < 2 Then
+            MsgBox("Errore nella lettura e backup della configurazione attuale. Nessun file è stato scritto")
+            ProgressBar1.Visible = False
+            Return ""
+        End If
         ' Keeps the text up to the first "STOP", which is the received text minus the appended
         ' marker.
         Dim configVar = Split(readingArray.ElementAt(1), "STOP", 2, CompareMethod.Binary)
@@ -166,8 +172,8 @@ Public Class Form1
             TextBoxCameraFR.Text = ""
         End If
 
-        Dim Mirror_Front_Camera = ini.GetKeyValue("section_1", "mirror_front_camera")
-        If Mirror_Front_Camera Or Mirror_Front_Camera = "1" Then
+        Dim Mirror_Front_Camera = iniGetValueBoolean("section_1", "mirror_front_camera", False)
+        If Mirror_Front_Camera Then
             CheckBoxMirrorFrontCamera.Checked = True
         Else
             CheckBoxMirrorFrontCamera.Checked = False
@@ -195,8 +201,8 @@ Public Class Form1
         If TextboxCameraRearRight.Text = "0" Then
             TextboxCameraRearRight.Text = ""
         End If
-        Dim Mirror_Rear_Camera = ini.GetKeyValue("section_1", "mirror_rear_camera")
-        If Mirror_Rear_Camera Or Mirror_Rear_Camera = "1" Then
+        Dim Mirror_Rear_Camera = iniGetValueBoolean("section_1", "mirror_rear_camera", False)
+        If Mirror_Rear_Camera Then
             CheckBoxMirrorRearCamera.Checked = True
         Else
             CheckBoxMirrorRearCamera.Checked = False
@@ -759,8 +765,9 @@ Public Class Form1
     End Sub
     ''' <summary>
     ''' Sends one command and collects output until the last line starts with a shell prompt:
-    ''' "kiwi@", or "root@" inside the sudo chroot. ReadExisting does not block, so ReadTimeout
-    ''' never applies and the loop spins until a prompt arrives.
+    ''' "kiwi@", or "root@" inside the sudo chroot, or with the login's "Password:" prompt, which
+    ''' the user name gets at a console that is logged out. ReadExisting does not block, so
+    ''' ReadTimeout never applies and the loop spins until a prompt arrives.
     ''' </summary>
     Private Function ExecuteComCommand(com As SerialPort, cmd As String) As String()
         Dim Incoming As String = ""
@@ -771,7 +778,7 @@ Public Class Form1
             If com.BytesToRead > 0 Then
                 Incoming += com.ReadExisting()
                 result = Incoming.Split(New String() {Environment.NewLine}, StringSplitOptions.None)
-                If result.Last.StartsWith("kiwi@") OrElse result.Last.StartsWith("root@") Then
+                If result.Last.StartsWith("kiwi@") OrElse result.Last.StartsWith("root@") OrElse result.Last.StartsWith("Password:") Then
                     ' Drops the prompt line, so Last is the final output line.
                     ReDim Preserve result(result.Count - 2)
                     Exit While

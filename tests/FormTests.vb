@@ -69,9 +69,10 @@ Public Class FormTests
 
     <Fact>
     Public Sub MirrorAndDetectionFlagsAreReadAndSaved()
-        Using form = Open(Ini("mirror_front_camera = 1", "forklift_detection_enable = true"))
+        Using form = Open(Ini("mirror_front_camera = 1", "mirror_rear_camera =", "forklift_detection_enable = true"))
             Click(form, "Button2")
             Assert.True(Find(Of CheckBox)(form, "CheckBoxMirrorFrontCamera").Checked)
+            ' mirror_rear_camera is empty: unticked.
             Assert.False(Find(Of CheckBox)(form, "CheckBoxMirrorRearCamera").Checked)
             Assert.True(Find(Of CheckBox)(form, "CheckBoxForkliftDetection").Checked)
             ' aruco_detection_enable is absent: unticked by default.

@@ -19,6 +19,16 @@ Public Class SerialTests
 
     <Fact>
     Public Sub ConnectReadsTheUnitsConfig()
+        ' Without a config on the unit, cat's answer holds no section and nothing is written.
+        File.Move(config, config + ".away")
+        Try
+            Using form = Open()
+                Assert.Equal({"Errore nella lettura e backup della configurazione attuale. Nessun file è stato scritto"}, Click(form, "Button1"))
+                Assert.False(File.Exists(WorkingCopy))
+            End Using
+        Finally
+            File.Move(config + ".away", config)
+        End Try
         Using form = Open()
             Assert.Equal({"Configurazione attuale letta con successo "}, Click(form, "Button1"))
             Assert.Equal(File.ReadAllText(WorkingCopy), File.ReadAllText(BackupCopy))
@@ -62,7 +72,15 @@ Public Class SerialTests
     <Fact>
     Public Sub SendWithEtsLinksAndEnablesTheGui()
         File.Delete(Path.Combine(wants, "gui.service"))
-        Using form = Open(File.ReadAllText(config))
+        ' The unit's console is at its login prompt, as after a reboot.
+        Using port As New IO.Ports.SerialPort("/dev/ttyUSB0") With {.ReadTimeout = 10000}
+            port.Open()
+            port.WriteLine("exit")
+            port.ReadTo("login: ")
+        End Using
+        ' A send that waits for a prompt that never comes would hang the run.
+        Using form = Open(File.ReadAllText(config)),
+              watchdog As New Threading.Timer(Sub(state) Environment.FailFast("Send still waits for a prompt"), Nothing, 120000, Threading.Timeout.Infinite)
             Click(form, "Button2")
             Find(Of CheckBox)(form, "CheckBoxSystemWithETS").Checked = True
             Assert.Equal({"Nuova configurazione inviata con successo "}, Click(form, "SingleModda"))

@@ -36,24 +36,24 @@ Module Ui
     ''' </summary>
     Public Function Click(form As Form, buttonName As String) As List(Of String)
         Dim said As New List(Of String)
-        Dim closer As New Timer With {.Interval = 200}
-        AddHandler closer.Tick,
-            Sub()
-                For Each box In Application.OpenForms.Cast(Of Form)().Where(Function(f) f.GetType().Name = "MessageBoxForm").ToList()
-                    said.Add(box.GetType().GetField("msgbox_text", BindingFlags.NonPublic Or BindingFlags.Instance).GetValue(box))
-                    box.Close()
-                Next
-            End Sub
-        closer.Start()
-        Find(Of Button)(form, buttonName).PerformClick()
-        closer.Dispose()
+        Using closer As New Timer With {.Interval = 200}
+            AddHandler closer.Tick,
+                Sub()
+                    For Each box In Application.OpenForms.Cast(Of Form)().Where(Function(f) f.GetType().Name = "MessageBoxForm").ToList()
+                        said.Add(box.GetType().GetField("msgbox_text", BindingFlags.NonPublic Or BindingFlags.Instance).GetValue(box))
+                        box.Close()
+                    Next
+                End Sub
+            closer.Start()
+            Find(Of Button)(form, buttonName).PerformClick()
+        End Using
         Return said
     End Function
 
     ''' <summary>
     ''' A working copy as ReceiveSerialData writes it: a blank line first, lines ending in \r\r\n.
-    ''' It opens with section_1 and the mirror flags, which every unit's config holds: Form1 reads
-    ''' them as Booleans, and an empty one stops the load. Later lines may set them again.
+    ''' It opens with section_1 and the mirror flags, which every unit's config holds. Later lines
+    ''' may set them again.
     ''' </summary>
     Public Function Ini(ParamArray lines As String()) As String
         Dim all = {"", "[section_1]", "mirror_front_camera = 0", "mirror_rear_camera = 0"}.Concat(lines)

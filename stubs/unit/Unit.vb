@@ -1,7 +1,8 @@
 ' Stand-in for the camera unit on the serial line, not the unit's own software: its serial
 ' console with kiwi logged in, working on a folder that stands for the unit's disk (the first
 ' argument). It echoes each line it reads, answers the few commands the configurator sends, and
-' ends every answer with a prompt. /mnt/root-ro/X is the same file as /X. mount, chmod and
+' ends every answer with a prompt. exit from kiwi's shell logs out to the login prompt, where any
+' password logs kiwi in again. /mnt/root-ro/X is the same file as /X. mount, chmod and
 ' systemctl only append the command to commands.log in the unit's folder.
 Imports System.IO
 
@@ -11,6 +12,8 @@ Module Unit
     Private cwdBeforeChroot As String = cwd
     Private user As String = "kiwi"
     Private status As Integer = 0
+    ' "" in the shell, else the login prompt the console shows: "login" or "Password".
+    Private login As String = ""
 
     Declare Function symlink Lib "libc" (target As String, linkPath As String) As Integer
     Declare Function unlink Lib "libc" (path As String) As Integer
@@ -20,11 +23,20 @@ Module Unit
         Dim line = Console.ReadLine()
         While line IsNot Nothing
             line = line.TrimEnd(vbCr)
-            Print(line)
-            For Each part In line.Split(New String() {" ; "}, StringSplitOptions.None)
-                Run(part.Trim())
-            Next
-            Console.Out.Write(user + "@unit:" + cwd + If(user = "root", "# ", "$ "))
+            If login = "Password" Then
+                ' The password is not echoed.
+                Print("")
+                login = ""
+            ElseIf login = "login" Then
+                Print(line)
+                login = "Password"
+            Else
+                Print(line)
+                For Each part In line.Split(New String() {" ; "}, StringSplitOptions.None)
+                    Run(part.Trim())
+                Next
+            End If
+            Console.Out.Write(If(login = "", user + "@unit:" + cwd + If(user = "root", "# ", "$ "), If(login = "login", "unit login: ", "Password: ")))
             Console.Out.Flush()
             line = Console.ReadLine()
         End While
@@ -92,6 +104,10 @@ Module Unit
                 cwd = "/"
                 user = "root"
             Case "exit"
+                If user = "kiwi" Then
+                    login = "login"
+                    cwdBeforeChroot = "/home/kiwi"
+                End If
                 cwd = cwdBeforeChroot
                 user = "kiwi"
             Case "cp"
