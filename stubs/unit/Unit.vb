@@ -12,7 +12,7 @@ Module Unit
     Private cwdBeforeChroot As String = cwd
     Private user As String = "kiwi"
     Private status As Integer = 0
-    ' "" in the shell, else the login prompt the console shows: "login" or "Password".
+    ' "" in the shell, else the login prompt the console shows.
     Private login As String = ""
 
     Declare Function symlink Lib "libc" (target As String, linkPath As String) As Integer
@@ -23,20 +23,20 @@ Module Unit
         Dim line = Console.ReadLine()
         While line IsNot Nothing
             line = line.TrimEnd(vbCr)
-            If login = "Password" Then
+            If login = "Password: " Then
                 ' The password is not echoed.
                 Print("")
                 login = ""
-            ElseIf login = "login" Then
+            ElseIf login <> "" Then
                 Print(line)
-                login = "Password"
+                login = "Password: "
             Else
                 Print(line)
                 For Each part In line.Split(New String() {" ; "}, StringSplitOptions.None)
                     Run(part.Trim())
                 Next
             End If
-            Console.Out.Write(If(login = "", user + "@unit:" + cwd + If(user = "root", "# ", "$ "), If(login = "login", "unit login: ", "Password: ")))
+            Console.Out.Write(If(login = "", user + "@unit:" + cwd + If(user = "root", "# ", "$ "), login))
             Console.Out.Flush()
             line = Console.ReadLine()
         End While
@@ -104,11 +104,13 @@ Module Unit
                 cwd = "/"
                 user = "root"
             Case "exit"
+                ' Out of the chroot back to kiwi's shell, or out of kiwi's shell to the login prompt.
                 If user = "kiwi" Then
-                    login = "login"
-                    cwdBeforeChroot = "/home/kiwi"
+                    login = "unit login: "
+                    cwd = "/home/kiwi"
+                Else
+                    cwd = cwdBeforeChroot
                 End If
-                cwd = cwdBeforeChroot
                 user = "kiwi"
             Case "cp"
                 Dim noClobber = words(1) = "-n"
