@@ -136,7 +136,6 @@ Public Class Form1
         'get configFilePath 
         If File.Exists(configFilePath) Then
             ini.Load(configFilePath, False)
-            Dim section As IniFile.IniSection = ini.GetSection("section_1")
             ButtonLeggi()
         Else
             MsgBox("Connect to device first")
@@ -148,65 +147,47 @@ Public Class Form1
         loadLocalIni()
     End Sub
     Private Sub ButtonLeggi()
-        Dim SerialFLStr = ini.GetKeyValue("section_1", "camera_front_left").Trim()
-        TextBoxCameraFL.Text = SerialFLStr
+        TextBoxCameraFL.Text = ini.GetKeyValue("section_1", "camera_front_left").Trim()
         ' A camera serial of "0" means no camera and is shown empty; iniSetCameraSerialValue
         ' writes "0" back for an empty box.
         If TextBoxCameraFL.Text = "0" Then
             TextBoxCameraFL.Text = ""
         End If
-        Dim SerialFCLStr = ini.GetKeyValue("section_1", "camera_front_center_left").Trim()
-        TextBoxCameraFCL.Text = SerialFCLStr
+        TextBoxCameraFCL.Text = ini.GetKeyValue("section_1", "camera_front_center_left").Trim()
         If TextBoxCameraFCL.Text = "0" Then
             TextBoxCameraFCL.Text = ""
         End If
 
-        Dim SerialFCRStr = ini.GetKeyValue("section_1", "camera_front_center_right").Trim()
-        TextBoxCameraFCR.Text = SerialFCRStr
+        TextBoxCameraFCR.Text = ini.GetKeyValue("section_1", "camera_front_center_right").Trim()
         If TextBoxCameraFCR.Text = "0" Then
             TextBoxCameraFCR.Text = ""
         End If
-        Dim SerialFRStr = ini.GetKeyValue("section_1", "camera_front_right").Trim()
-        TextBoxCameraFR.Text = SerialFRStr
+        TextBoxCameraFR.Text = ini.GetKeyValue("section_1", "camera_front_right").Trim()
         If TextBoxCameraFR.Text = "0" Then
             TextBoxCameraFR.Text = ""
         End If
 
-        Dim Mirror_Front_Camera = iniGetValueBoolean("section_1", "mirror_front_camera", False)
-        If Mirror_Front_Camera Then
-            CheckBoxMirrorFrontCamera.Checked = True
-        Else
-            CheckBoxMirrorFrontCamera.Checked = False
-        End If
+        CheckBoxMirrorFrontCamera.Checked = iniGetValueBoolean("section_1", "mirror_front_camera", False)
         'Rear
-        Dim SerialRLStr = ini.GetKeyValue("section_1", "camera_rear_left").Trim()
-        TextBoxCameraRL.Text = SerialRLStr
+        TextBoxCameraRL.Text = ini.GetKeyValue("section_1", "camera_rear_left").Trim()
         If TextBoxCameraRL.Text = "0" Then
             TextBoxCameraRL.Text = ""
         End If
-        Dim SerialRCLStr = ini.GetKeyValue("section_1", "camera_rear_center_left").Trim()
-        TextBoxCameraRCL.Text = SerialRCLStr
+        TextBoxCameraRCL.Text = ini.GetKeyValue("section_1", "camera_rear_center_left").Trim()
         If TextBoxCameraRCL.Text = "0" Then
             TextBoxCameraRCL.Text = ""
         End If
 
-        Dim SerialRCRStr = ini.GetKeyValue("section_1", "camera_rear_center_right").Trim()
-        TextBoxCameraRCR.Text = SerialRCRStr
+        TextBoxCameraRCR.Text = ini.GetKeyValue("section_1", "camera_rear_center_right").Trim()
         If TextBoxCameraRCR.Text = "0" Then
             TextBoxCameraRCR.Text = ""
         End If
 
-        Dim SerialRRstr = ini.GetKeyValue("section_1", "camera_rear_right").Trim()
-        TextboxCameraRearRight.Text = SerialRRstr
+        TextboxCameraRearRight.Text = ini.GetKeyValue("section_1", "camera_rear_right").Trim()
         If TextboxCameraRearRight.Text = "0" Then
             TextboxCameraRearRight.Text = ""
         End If
-        Dim Mirror_Rear_Camera = iniGetValueBoolean("section_1", "mirror_rear_camera", False)
-        If Mirror_Rear_Camera Then
-            CheckBoxMirrorRearCamera.Checked = True
-        Else
-            CheckBoxMirrorRearCamera.Checked = False
-        End If
+        CheckBoxMirrorRearCamera.Checked = iniGetValueBoolean("section_1", "mirror_rear_camera", False)
 
         'Person
         TextBoxNormalTAF.Text = ini.GetKeyValue("section_1", "threshold_alarm_front")
@@ -597,7 +578,6 @@ Public Class Form1
             saveIni()
             myFile = File.ReadAllText(configFilePath)
             Dim reader As System.IO.StringReader = New System.IO.StringReader(myFile)
-            Dim myFileAll As String = Replace(myFile, "= ", " = ")
 
             ProgressBar1.Visible = True
             ProgressBar1.Minimum = 1
@@ -820,8 +800,7 @@ Public Class Form1
             Return defaultValue
         Else
             Try
-                Dim itmp = Convert.ToInt32(istr)
-                Return itmp
+                Return Convert.ToInt32(istr)
             Catch
                 Return defaultValue
             End Try

@@ -8,7 +8,7 @@ Imports System.IO
 Public Class IniFile
     Private ReadOnly sections As New List(Of IniSection)
 
-    Public Class IniSection
+    Private Class IniSection
         Public ReadOnly Name As String
         ' Key to value, in the order the keys were added.
         Friend ReadOnly Values As New Collections.Specialized.OrderedDictionary()
@@ -39,7 +39,7 @@ Public Class IniFile
         Next
     End Sub
 
-    Public Function GetSection(name As String) As IniSection
+    Private Function GetSection(name As String) As IniSection
         Return sections.Find(Function(s) s.Name = name)
     End Function
 
