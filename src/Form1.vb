@@ -93,9 +93,9 @@ Public Class Form1
         End If
         ' Keeps the text up to the first "STOP", which is the received text minus the appended
         ' marker.
-        Dim configVar = Split(readingArray.ElementAt(1), "STOP", 2, CompareMethod.Binary)
+        Dim configVar = Split(readingArray(1), "STOP", 2, CompareMethod.Binary)
         ' Restores the "[" removed by the first Split, preceded by a blank line.
-        Dim config = vbCr + vbCrLf + "[" + configVar.ElementAt(0)
+        Dim config = vbCr + vbCrLf + "[" + configVar(0)
         ' And evaluates both operands, so both writes are attempted whatever the first returns.
         If writeToFile(configFileBackupPath, config) = True And
             writeToFile(configFilePath, config) Then
@@ -577,7 +577,7 @@ Public Class Form1
             ' Saving first makes the file sent match what is on screen.
             saveIni()
             myFile = File.ReadAllText(configFilePath)
-            Dim reader As System.IO.StringReader = New System.IO.StringReader(myFile)
+            Dim reader As New StringReader(myFile)
 
             ProgressBar1.Visible = True
             ProgressBar1.Minimum = 1
@@ -636,7 +636,7 @@ Public Class Form1
                 Threading.Thread.Sleep(500)
                 ' The gui.service link is added or removed directly in the writable root's
                 ' graphical.target.wants, which makes the ETS choice persist.
-                If CheckBoxSystemWithETS.Checked() Then
+                If CheckBoxSystemWithETS.Checked Then
                     ExecuteComCommand(Com1, "sudo ln -s /lib/systemd/system/gui.service /mnt/root-ro/etc/systemd/system/graphical.target.wants/gui.service")
                 Else
                     ExecuteComCommand(Com1, "sudo rm /mnt/root-ro/etc/systemd/system/graphical.target.wants/gui.service")
@@ -651,7 +651,7 @@ Public Class Form1
                 ' and later sends leave it alone.
                 ExecuteComCommand(Com1, "cp -n /home/kiwi/app/kiwi_ai/anticollision/config.txt /home/kiwi/app/kiwi_ai/anticollision/config_bkp.txt")
                 ' The > truncates config_new.txt; every line below is appended to it.
-                ExecuteComCommand(Com1, "echo " + Chr(34) + "#new config" + """ > /home/kiwi/config_new.txt")
+                ExecuteComCommand(Com1, "echo ""#new config"" > /home/kiwi/config_new.txt")
                 ProgressBar1.Increment(1)
                 Threading.Thread.Sleep(500)
                 While True
@@ -674,7 +674,7 @@ Public Class Form1
 
                     ' One echo per line, each waiting for the prompt. The progress bar stops at
                     ' Maximum when the file has more lines than the bar has steps.
-                    ExecuteComCommand(Com1, "echo " + Chr(34) + tempLine + """ >> /home/kiwi/config_new.txt")
+                    ExecuteComCommand(Com1, "echo """ + tempLine + """ >> /home/kiwi/config_new.txt")
                     ProgressBar1.Increment(1)
                     Threading.Thread.Sleep(500)
                 End While
