@@ -24,12 +24,12 @@ Partial Class Form1
     Private Sub InitializeComponent()
         Dim resources As System.ComponentModel.ComponentResourceManager = New System.ComponentModel.ComponentResourceManager(GetType(Form1))
         Me.CheckBoxAdvanced = New System.Windows.Forms.CheckBox()
-        Me.Button2 = New System.Windows.Forms.Button()
-        Me.Button1 = New System.Windows.Forms.Button()
+        Me.ButtonLoad = New System.Windows.Forms.Button()
+        Me.ButtonConnect = New System.Windows.Forms.Button()
         Me.SplitContainer1 = New System.Windows.Forms.SplitContainer()
         Me.ProgressBar1 = New System.Windows.Forms.ProgressBar()
-        Me.SingleModda = New System.Windows.Forms.Button()
-        Me.Button3 = New System.Windows.Forms.Button()
+        Me.ButtonSend = New System.Windows.Forms.Button()
+        Me.ButtonSave = New System.Windows.Forms.Button()
         Me.PanelNormal = New System.Windows.Forms.Panel()
         Me.TabControl1 = New System.Windows.Forms.TabControl()
         Me.TabPagePerson = New System.Windows.Forms.TabPage()
@@ -157,23 +157,23 @@ Partial Class Form1
         Me.CheckBoxAdvanced.Text = "Advanced"
         Me.CheckBoxAdvanced.UseVisualStyleBackColor = True
         '
-        'Button2
+        'ButtonLoad
         '
-        Me.Button2.Location = New System.Drawing.Point(512, 23)
-        Me.Button2.Name = "Button2"
-        Me.Button2.Size = New System.Drawing.Size(75, 23)
-        Me.Button2.TabIndex = 1
-        Me.Button2.Text = "Load"
-        Me.Button2.UseVisualStyleBackColor = True
+        Me.ButtonLoad.Location = New System.Drawing.Point(512, 23)
+        Me.ButtonLoad.Name = "ButtonLoad"
+        Me.ButtonLoad.Size = New System.Drawing.Size(75, 23)
+        Me.ButtonLoad.TabIndex = 1
+        Me.ButtonLoad.Text = "Load"
+        Me.ButtonLoad.UseVisualStyleBackColor = True
         '
-        'Button1
+        'ButtonConnect
         '
-        Me.Button1.Location = New System.Drawing.Point(593, 23)
-        Me.Button1.Name = "Button1"
-        Me.Button1.Size = New System.Drawing.Size(75, 23)
-        Me.Button1.TabIndex = 0
-        Me.Button1.Text = "Connect"
-        Me.Button1.UseVisualStyleBackColor = True
+        Me.ButtonConnect.Location = New System.Drawing.Point(593, 23)
+        Me.ButtonConnect.Name = "ButtonConnect"
+        Me.ButtonConnect.Size = New System.Drawing.Size(75, 23)
+        Me.ButtonConnect.TabIndex = 0
+        Me.ButtonConnect.Text = "Connect"
+        Me.ButtonConnect.UseVisualStyleBackColor = True
         '
         'SplitContainer1
         '
@@ -185,11 +185,11 @@ Partial Class Form1
         'SplitContainer1.Panel1
         '
         Me.SplitContainer1.Panel1.Controls.Add(Me.ProgressBar1)
-        Me.SplitContainer1.Panel1.Controls.Add(Me.SingleModda)
-        Me.SplitContainer1.Panel1.Controls.Add(Me.Button3)
+        Me.SplitContainer1.Panel1.Controls.Add(Me.ButtonSend)
+        Me.SplitContainer1.Panel1.Controls.Add(Me.ButtonSave)
         Me.SplitContainer1.Panel1.Controls.Add(Me.CheckBoxAdvanced)
-        Me.SplitContainer1.Panel1.Controls.Add(Me.Button1)
-        Me.SplitContainer1.Panel1.Controls.Add(Me.Button2)
+        Me.SplitContainer1.Panel1.Controls.Add(Me.ButtonConnect)
+        Me.SplitContainer1.Panel1.Controls.Add(Me.ButtonLoad)
         Me.SplitContainer1.Panel1.Cursor = System.Windows.Forms.Cursors.Arrow
         '
         'SplitContainer1.Panel2
@@ -209,23 +209,23 @@ Partial Class Form1
         Me.ProgressBar1.TabIndex = 6
         Me.ProgressBar1.Visible = False
         '
-        'SingleModda
+        'ButtonSend
         '
-        Me.SingleModda.Location = New System.Drawing.Point(352, 23)
-        Me.SingleModda.Name = "SingleModda"
-        Me.SingleModda.Size = New System.Drawing.Size(75, 23)
-        Me.SingleModda.TabIndex = 5
-        Me.SingleModda.Text = "Send"
-        Me.SingleModda.UseVisualStyleBackColor = True
+        Me.ButtonSend.Location = New System.Drawing.Point(352, 23)
+        Me.ButtonSend.Name = "ButtonSend"
+        Me.ButtonSend.Size = New System.Drawing.Size(75, 23)
+        Me.ButtonSend.TabIndex = 5
+        Me.ButtonSend.Text = "Send"
+        Me.ButtonSend.UseVisualStyleBackColor = True
         '
-        'Button3
+        'ButtonSave
         '
-        Me.Button3.Location = New System.Drawing.Point(431, 23)
-        Me.Button3.Name = "Button3"
-        Me.Button3.Size = New System.Drawing.Size(75, 23)
-        Me.Button3.TabIndex = 4
-        Me.Button3.Text = "Save dummy ini"
-        Me.Button3.UseVisualStyleBackColor = True
+        Me.ButtonSave.Location = New System.Drawing.Point(431, 23)
+        Me.ButtonSave.Name = "ButtonSave"
+        Me.ButtonSave.Size = New System.Drawing.Size(75, 23)
+        Me.ButtonSave.TabIndex = 4
+        Me.ButtonSave.Text = "Save dummy ini"
+        Me.ButtonSave.UseVisualStyleBackColor = True
         '
         'PanelNormal
         '
@@ -1277,8 +1277,8 @@ Partial Class Form1
 
     End Sub
     Friend WithEvents CheckBoxAdvanced As CheckBox
-    Friend WithEvents Button2 As Button
-    Friend WithEvents Button1 As Button
+    Friend WithEvents ButtonLoad As Button
+    Friend WithEvents ButtonConnect As Button
     Friend WithEvents SplitContainer1 As SplitContainer
     Friend WithEvents PanelAdvanced As Panel
     Friend WithEvents LabelAdvanced As Label
@@ -1296,14 +1296,14 @@ Partial Class Form1
     Friend WithEvents labelCameraFrontLeft As Label
     Friend WithEvents CheckBoxMirrorFrontCamera As CheckBox
     Friend WithEvents CheckBoxMirrorRearCamera As CheckBox
-    Friend WithEvents Button3 As Button
+    Friend WithEvents ButtonSave As Button
     Friend WithEvents labelCameraRearRight As Label
     Friend WithEvents labelCameraRearCenterRight As Label
     Friend WithEvents TextboxCameraRearRight As TextBox
     Friend WithEvents TextBoxCameraRCR As TextBox
     Friend WithEvents TextBoxCameraRCL As TextBox
     Friend WithEvents TextBoxCameraRL As TextBox
-    Friend WithEvents SingleModda As Button
+    Friend WithEvents ButtonSend As Button
     Friend WithEvents ProgressBar1 As ProgressBar
     Friend WithEvents GroupBoxCamerasSettings As GroupBox
     Friend WithEvents CheckBoxSystemWithETS As CheckBox

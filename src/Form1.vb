@@ -120,7 +120,7 @@ Public Class Form1
         configFileBackupPath = System.Environment.GetFolderPath(Environment.SpecialFolder.UserProfile) + Path.DirectorySeparatorChar + ".ke-cfg_backup" + ".ini"
     End Sub
 
-    Private Sub Button1_Click(sender As Object, e As EventArgs) Handles Button1.Click
+    Private Sub ButtonConnect_Click(sender As Object, e As EventArgs) Handles ButtonConnect.Click
         ReceiveSerialData()
     End Sub
 
@@ -143,7 +143,7 @@ Public Class Form1
 
     End Sub
 
-    Private Sub Button2_Click(sender As Object, e As EventArgs) Handles Button2.Click
+    Private Sub ButtonLoad_Click(sender As Object, e As EventArgs) Handles ButtonLoad.Click
         loadLocalIni()
     End Sub
     Private Sub ButtonLeggi()
@@ -537,7 +537,7 @@ Public Class Form1
 
 
     End Sub
-    Private Sub Button3_Click(sender As Object, e As EventArgs) Handles Button3.Click
+    Private Sub ButtonSave_Click(sender As Object, e As EventArgs) Handles ButtonSave.Click
         saveIni()
         If File.Exists(configFilePath) Then
             MsgBox("configurazione salvata con successo")
@@ -570,7 +570,7 @@ Public Class Form1
     ''' line inside a chroot. It then sets the gui service for ETS, restores read-only mode and
     ''' restarts process.service.
     ''' </summary>
-    Private Sub SingleModda_Click(sender As Object, e As EventArgs) Handles SingleModda.Click
+    Private Sub ButtonSend_Click(sender As Object, e As EventArgs) Handles ButtonSend.Click
 
         Dim myFile As String = ""
         If File.Exists(configFilePath) Then

@@ -23,14 +23,14 @@ Public Class SerialTests
         File.Move(config, config + ".away")
         Try
             Using form = Open()
-                Assert.Equal({"Errore nella lettura e backup della configurazione attuale. Nessun file è stato scritto"}, Click(form, "Button1"))
+                Assert.Equal({"Errore nella lettura e backup della configurazione attuale. Nessun file è stato scritto"}, Click(form, "ButtonConnect"))
                 Assert.False(File.Exists(WorkingCopy))
             End Using
         Finally
             File.Move(config + ".away", config)
         End Try
         Using form = Open()
-            Assert.Equal({"Configurazione attuale letta con successo "}, Click(form, "Button1"))
+            Assert.Equal({"Configurazione attuale letta con successo "}, Click(form, "ButtonConnect"))
             Assert.Equal(File.ReadAllText(WorkingCopy), File.ReadAllText(BackupCopy))
             Assert.Equal("21034455", Find(Of TextBox)(form, "TextBoxCameraFL").Text)
             Assert.Equal("", Find(Of TextBox)(form, "TextBoxCameraFCL").Text)
@@ -41,17 +41,17 @@ Public Class SerialTests
     <Fact>
     Public Sub SendWithoutAWorkingCopyAsksToSave()
         Using form = Open()
-            Assert.Equal({"Save Configuration First"}, Click(form, "SingleModda"))
+            Assert.Equal({"Save Configuration First"}, Click(form, "ButtonSend"))
         End Using
     End Sub
 
     <Fact>
     Public Sub SendWritesTheFormToTheUnitAndConnectReadsItBack()
         Using form = Open()
-            Click(form, "Button1")
+            Click(form, "ButtonConnect")
             Find(Of TextBox)(form, "TextBoxNormalTAF").Text = "999"
             Find(Of CheckBox)(form, "CheckBoxSystemWithETS").Checked = False
-            Assert.Equal({"Nuova configurazione inviata con successo "}, Click(form, "SingleModda"))
+            Assert.Equal({"Nuova configurazione inviata con successo "}, Click(form, "ButtonSend"))
         End Using
         Assert.Contains("threshold_alarm_front = 999", File.ReadAllLines(config))
         Assert.Contains("alarm_out_serial_msg = $SR0 97\r\n", File.ReadAllLines(config))
@@ -63,7 +63,7 @@ Public Class SerialTests
         Assert.Equal("sudo systemctl restart process.service", done.Last())
 
         Using form = Open()
-            Click(form, "Button1")
+            Click(form, "ButtonConnect")
             Assert.Equal("999", Find(Of TextBox)(form, "TextBoxNormalTAF").Text)
             Assert.False(Find(Of CheckBox)(form, "CheckBoxSystemWithETS").Checked)
         End Using
@@ -81,9 +81,9 @@ Public Class SerialTests
         ' A send that waits for a prompt that never comes would hang the run.
         Using form = Open(File.ReadAllText(config)),
               watchdog As New Threading.Timer(Sub(state) Environment.FailFast("Send still waits for a prompt"), Nothing, 120000, Threading.Timeout.Infinite)
-            Click(form, "Button2")
+            Click(form, "ButtonLoad")
             Find(Of CheckBox)(form, "CheckBoxSystemWithETS").Checked = True
-            Assert.Equal({"Nuova configurazione inviata con successo "}, Click(form, "SingleModda"))
+            Assert.Equal({"Nuova configurazione inviata con successo "}, Click(form, "ButtonSend"))
         End Using
         Assert.True(GuiLinked())
         Assert.Contains("rtsp_stream_out = 1", File.ReadAllLines(config))
