@@ -136,7 +136,7 @@ Public Class Form1
         'get configFilePath 
         If File.Exists(configFilePath) Then
             ini.Load(configFilePath, False)
-            ButtonLeggi()
+            leggiIni()
         Else
             MsgBox("Connect to device first")
         End If
@@ -146,7 +146,7 @@ Public Class Form1
     Private Sub ButtonLoad_Click(sender As Object, e As EventArgs) Handles ButtonLoad.Click
         loadLocalIni()
     End Sub
-    Private Sub ButtonLeggi()
+    Private Sub leggiIni()
         TextBoxCameraFL.Text = ini.GetKeyValue("section_1", "camera_front_left").Trim()
         ' A camera serial of "0" means no camera and is shown empty; iniSetCameraSerialValue
         ' writes "0" back for an empty box.
@@ -438,7 +438,7 @@ Public Class Form1
                 CheckBoxOkBeep.Checked
             }
             ' Position in each list is the bit number: Rele1 bit 0, Rele2 bit 1, Rele3 bit 2,
-            ' Green bit 3, Yellow bit 4, Red bit 5, Beep bit 6. These match the masks ButtonLeggi
+            ' Green bit 3, Yellow bit 4, Red bit 5, Beep bit 6. These match the masks leggiIni
             ' tests. Example: Beep, Red and Rele1 give 64 + 32 + 1 = 97, hex 61. Reordering a list
             ' changes what the device receives.
             Dim alarmCheckSerial As Byte = 0
@@ -611,19 +611,19 @@ Public Class Form1
 
 
                 Dim i As Integer = 0
-                Dim myFlag As Boolean = False
+                Dim remounted As Boolean = False
                 ' Up to five tries. The command ends with echo $?, so the last output line before
                 ' the prompt is the mount exit status, and "0" means success. On failure the send
                 ' continues and only warns that the change will not persist.
                 While i < 5
-                    Dim returnS = ExecuteComCommand(Com1, "echo DEVICE_PASSWORD | sudo -S mount -o remount,rw /mnt/root-ro ; echo $?")
-                    If returnS.Last.StartsWith("0") Then
-                        myFlag = True
+                    Dim output = ExecuteComCommand(Com1, "echo DEVICE_PASSWORD | sudo -S mount -o remount,rw /mnt/root-ro ; echo $?")
+                    If output.Last.StartsWith("0") Then
+                        remounted = True
                         Exit While
                     End If
                     i += 1
                 End While
-                If Not myFlag Then
+                If Not remounted Then
                     MsgBox("Unable to remount RW, the saved configuration will not be persistent")
                 End If
 
@@ -702,17 +702,17 @@ Public Class Form1
                 Threading.Thread.Sleep(500)
 
                 i = 0
-                myFlag = False
+                remounted = False
                 ' Same five-try exit-status check as the RW remount.
                 While i < 5
-                    Dim returnS = ExecuteComCommand(Com1, "sudo mount -o remount,ro /mnt/root-ro ; echo $?")
-                    If returnS.Last.StartsWith("0") Then
-                        myFlag = True
+                    Dim output = ExecuteComCommand(Com1, "sudo mount -o remount,ro /mnt/root-ro ; echo $?")
+                    If output.Last.StartsWith("0") Then
+                        remounted = True
                         Exit While
                     End If
                     i += 1
                 End While
-                If Not myFlag Then
+                If Not remounted Then
                     MsgBox("Unable to remount RO")
                 End If
 
@@ -808,7 +808,7 @@ Public Class Form1
     End Function
 
     ''' <summary>
-    ''' An empty serial is stored as "0", the value ButtonLeggi shows as empty.
+    ''' An empty serial is stored as "0", the value leggiIni shows as empty.
     ''' </summary>
     Private Sub iniSetCameraSerialValue(section As String, param As String, value As String)
         If value = "" Then
@@ -849,7 +849,7 @@ Public Class Form1
 
     End Sub
 
-    Private Sub TextBox9_TextChanged(sender As Object, e As EventArgs) Handles TextBoxAlarmFrontSign.TextChanged
+    Private Sub TextBoxAlarmFrontSign_TextChanged(sender As Object, e As EventArgs) Handles TextBoxAlarmFrontSign.TextChanged
 
     End Sub
 End Class
