@@ -116,8 +116,8 @@ Public Class Form1
         Me.Text = Me.Text + " " + System.Reflection.Assembly.GetExecutingAssembly().GetName().Version.ToString()
         ' The working copy and backup live in the user profile as dot-files; every load, save and
         ' send uses these two paths.
-        configFilePath = System.Environment.GetFolderPath(Environment.SpecialFolder.UserProfile) + Path.DirectorySeparatorChar + ".ke-cfg" + ".ini"
-        configFileBackupPath = System.Environment.GetFolderPath(Environment.SpecialFolder.UserProfile) + Path.DirectorySeparatorChar + ".ke-cfg_backup" + ".ini"
+        configFilePath = Environment.GetFolderPath(Environment.SpecialFolder.UserProfile) + Path.DirectorySeparatorChar + ".ke-cfg.ini"
+        configFileBackupPath = Environment.GetFolderPath(Environment.SpecialFolder.UserProfile) + Path.DirectorySeparatorChar + ".ke-cfg_backup.ini"
     End Sub
 
     Private Sub ButtonConnect_Click(sender As Object, e As EventArgs) Handles ButtonConnect.Click
@@ -548,10 +548,10 @@ Public Class Form1
     ''' Overwrites the file with content; any exception gives False.
     ''' </summary>
     Private Function writeToFile(filename As String, content As String)
-        Dim objWriter As IO.StreamWriter
+        Dim objWriter As StreamWriter
         Dim result As Boolean
         Try
-            objWriter = New IO.StreamWriter(filename)
+            objWriter = New StreamWriter(filename)
             objWriter.Write(content)
             objWriter.Close()
             result = True
